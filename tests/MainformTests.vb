@@ -1,5 +1,3 @@
-Imports RDR2Tweaks
-
 ' Each test writes its own system.xml under the HOME that the test command hands the test host.
 Public Class MainformTests
     Implements IDisposable
