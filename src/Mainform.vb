@@ -44,10 +44,10 @@ Public Class Mainform
 
     Function LoadStore()
         tbSharpenIntensity.Text = sharpenIntensityt.Store
-        ' The stored text is turned into a number and scaled by 10 to fit the slider's 0 to 50
-        ' range. For example, "1.750000" gives 17.5, which becomes 18 as the Integer Value. Any
-        ' value above 5.0 gives more than 50, and the slider throws.
-        trackbarSharpenIntensity.Value = sharpenIntensityt.Store * 10
+        ' The stored text is read as a number with a dot, whatever the culture, and scaled by 10 to
+        ' fit the slider's 0 to 50 range. For example, "1.750000" gives 17.5, which becomes 18 as
+        ' the Integer Value. Any value above 5.0 puts the slider at its end.
+        trackbarSharpenIntensity.Value = Math.Min(Val(sharpenIntensityt.Store) * 10, trackbarSharpenIntensity.Maximum)
     End Function
 
 
@@ -150,6 +150,7 @@ Public Class Mainform
     Function ReturnScope(filedata As String, findstring1 As String, findstring2 As String)
         'setting string
         Dim settingstring As String = ""
+        If filedata.IndexOf(findstring1) = -1 Then Return settingstring
         ' Takes the text between the first findstring1 and the next findstring2 after it. For
         ' example, <sharpenIntensity value="1.000000" /> gives "1.000000".
         settingstring = filedata.Substring(filedata.IndexOf(findstring1) + findstring1.Length,
@@ -167,6 +168,7 @@ Public Class Mainform
     End Function
 
     Function SaveScopeTB(ByRef filedata As String, a As RDR2Setting, atb As TextBox, findstring1 As String, findstring2 As String)
+        If filedata.IndexOf(findstring1) = -1 Then Exit Function
         Dim before As String = filedata.Substring(0, filedata.IndexOf(findstring1))
         ' Keeps everything before the tag and everything from endString onward, so only the value
         ' text is replaced. Only the first match of findstring1 is changed.
@@ -180,16 +182,20 @@ Public Class Mainform
     Private Sub trackbarSharpenIntensity_Scroll(sender As Object, e As EventArgs) Handles trackbarSharpenIntensity.Scroll
         Dim shrpIntense As Double = trackbarSharpenIntensity.Value / 10
         ' The slider's 0 to 50 maps to 0.0 to 5.0 in 0.1 steps. The rightmost 0 in the format
-        ' forces six decimals, so 17 gives "1.700000". The decimal separator follows the current
-        ' culture.
-        tbSharpenIntensity.Text = Format(shrpIntense, "0.#00000")
+        ' forces six decimals, so 17 gives "1.700000". The decimal separator is always a dot, as in
+        ' the settings file.
+        tbSharpenIntensity.Text = shrpIntense.ToString("0.#00000", Globalization.CultureInfo.InvariantCulture)
     End Sub
 
     Private Sub btnChange_Click(sender As Object, e As EventArgs) Handles btnChange.Click
 
         'dim settings file path
         If FilePath <> "" Then
-            ' The textbox text is written as it stands. Nothing here checks that it is a number.
+            ' Only a plain number with a dot, as the settings file holds it, is written.
+            If Not Double.TryParse(tbSharpenIntensity.Text, Globalization.NumberStyles.AllowDecimalPoint, Globalization.CultureInfo.InvariantCulture, Nothing) Then
+                MsgBox(tbSharpenIntensity.Text & " is not a number.")
+                Exit Sub
+            End If
             SaveScopeTB(cfgFileData, sharpenIntensityt, tbSharpenIntensity, sharpenIntensityt.FindString, endString)
 
             If cfgFileData <> "" Then
@@ -211,13 +217,13 @@ Public Class Mainform
 
     Private Sub DefaultToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DefaultToolStripMenuItem.Click
         tbSharpenIntensity.Text = sharpenIntensityt.DefaultStore
-        trackbarSharpenIntensity.Value = sharpenIntensityt.DefaultStore * 10
+        trackbarSharpenIntensity.Value = Val(sharpenIntensityt.DefaultStore) * 10
     End Sub
 
     Private Sub RecommendedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RecommendedToolStripMenuItem.Click
         tbSharpenIntensity.Text = sharpenIntensityt.UltraStore
         ' "3.800000" gives 38, inside the slider's maximum of 50.
-        trackbarSharpenIntensity.Value = sharpenIntensityt.UltraStore * 10
+        trackbarSharpenIntensity.Value = Val(sharpenIntensityt.UltraStore) * 10
     End Sub
 
     Private Sub btnInfo_Click(sender As Object, e As EventArgs) Handles btnInfo.Click

@@ -5,6 +5,11 @@ Public Class MainformTests
     Private ReadOnly settingsDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Rockstar Games", "Red Dead Redemption 2", "Settings")
     Private ReadOnly form As New Mainform()
 
+    Public Sub New()
+        ' A machine with a comma as decimal separator: the file and the text box keep the dot.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+    End Sub
+
     Private Function WriteSettings(folder As String, value As String) As String
         Directory.CreateDirectory(folder)
         Dim file As String = Path.Combine(folder, "system.xml")
@@ -35,13 +40,15 @@ Public Class MainformTests
         Assert.Equal(64, Find(Of PictureBox)("PictureBox2").Image.Width)
     End Sub
 
-    <Fact>
-    Public Sub LoadReadsTheSettingsFileAndSkipsBackups()
-        WriteSettings(settingsDir, "1.750000")
+    <Theory>
+    <InlineData("1.750000", 18)>
+    <InlineData("6.000000", 50)>
+    Public Sub LoadReadsTheSettingsFileAndSkipsBackups(value As String, slider As Integer)
+        WriteSettings(settingsDir, value)
         WriteSettings(Path.Combine(settingsDir, "backup"), "4.000000")
         form.Show()
-        Assert.Equal("1.750000", Find(Of TextBox)("tbSharpenIntensity").Text)
-        Assert.Equal(18, Find(Of TrackBar)("trackbarSharpenIntensity").Value)
+        Assert.Equal(value, Find(Of TextBox)("tbSharpenIntensity").Text)
+        Assert.Equal(slider, Find(Of TrackBar)("trackbarSharpenIntensity").Value)
     End Sub
 
     <Fact>
